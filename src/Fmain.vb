@@ -20,6 +20,8 @@ Public Class Fmain
     End Sub
 
     Private Sub PicA_MouseLeave(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PicA.MouseLeave
+        ' A leave while the pointer is still over the picture is not a leave.
+        If sender.Parent.RectangleToScreen(sender.Bounds).Contains(MousePosition) Then Exit Sub
         TimerA.Enabled = False
         PicA.BorderStyle = BorderStyle.None
     End Sub
@@ -399,6 +401,7 @@ Public Class Fmain
     End Sub
 
     Private Sub PicB_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs) Handles PicB.MouseLeave, PicC.MouseLeave, PicD.MouseLeave, PicE.MouseLeave
+        If sender.Parent.RectangleToScreen(sender.Bounds).Contains(MousePosition) Then Exit Sub
         CType(sender, PictureBox).BorderStyle = BorderStyle.None
     End Sub
 
