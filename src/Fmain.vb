@@ -336,14 +336,18 @@ Public Class Fmain
     End Sub
 
     Private Sub PicE_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PicE.Click
+        ' A click ends the press without a drag.
+        PicE.Tag = ""
         TimerUp_Tick(sender, e)
     End Sub
 
     Private Sub PicE_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles PicE.MouseMove
-        ' DoDragDrop returns only when the drag ends, and clearing Tag afterwards lets one left
-        ' press start at most one drag.
-        If PicE.Tag = "Y" Then PicE.DoDragDrop(PicE.BackgroundImage, DragDropEffects.Move)
-        PicE.Tag = ""
+        ' DoDragDrop returns only when the drag ends, and MouseMove may arrive while it runs, so Tag
+        ' is cleared before the drag starts and one left press starts at most one drag.
+        If PicE.Tag = "Y" Then
+            PicE.Tag = ""
+            PicE.DoDragDrop(PicE.BackgroundImage, DragDropEffects.Move)
+        End If
     End Sub
 
     Private Sub Pe_DragDrop(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles Pe.DragDrop
@@ -352,7 +356,7 @@ Public Class Fmain
     End Sub
 
     Private Sub Pe_DragEnter(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles Pe.DragEnter
-        If e.Data.GetDataPresent(DataFormats.Bitmap) Then
+        If e.Data.GetDataPresent(GetType(Bitmap)) Then
             e.Effect = DragDropEffects.Move
         End If
     End Sub
