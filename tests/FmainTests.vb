@@ -108,6 +108,8 @@ Public Class FmainTests
         Assert.Equal(0, Score)
         Raise(f.PicB, "MouseDown", Press(MouseButtons.Right))
         Assert.Equal(-2, Score)
+        Raise(f.PicB, "Click")
+        Assert.False(f.TimerA.Enabled)
     End Sub
 
     <Fact>
