@@ -95,7 +95,6 @@ Namespace My
 
     <Global.Microsoft.VisualBasic.HideModuleNameAttribute()>  _
     Friend Module MySettingsProperty
-        
         Friend ReadOnly Property Settings() As Global.WindowsApplication1.My.MySettings
             Get
                 Return Global.WindowsApplication1.My.MySettings.Default
