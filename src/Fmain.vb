@@ -150,12 +150,12 @@ Public Class Fmain
         Else
             Pe.Location = New Point(Rnd() * (ClientSize.Width - Pe.Width), Rnd() * (ClientSize.Height - 40 - Pe.Height - Lbws.Top - Lbws.Height) + Lbws.Top + Lbws.Height)
             Pe.BackgroundImage = Nothing
-            ' Repeats until the item is more than a box width away horizontally and a box height
+            ' Repeats until the item is more than a box width away horizontally or a box height
             ' away vertically, so the drag never starts on top of the drop box.
             Do
                 PicE.Location = New Point(Rnd() * (ClientSize.Width - Pe.Width), Rnd() * (ClientSize.Height - 40 - Pe.Height - Lbws.Top - Lbws.Height) + Lbws.Top + Lbws.Height)
                 LbE.Location = New Point(PicE.Left + (PicE.Width - LbE.Width) / 2, PicE.Top + PicE.Height)
-            Loop Until (Math.Abs(Pe.Left - PicE.Left) > Pe.Width And Math.Abs(Pe.Top - PicE.Top) > Pe.Height)
+            Loop Until (Math.Abs(Pe.Left - PicE.Left) > Pe.Width Or Math.Abs(Pe.Top - PicE.Top) > Pe.Height)
             Pe.Visible = True
             PicE.Visible = True
             LbE.Visible = True
@@ -264,7 +264,7 @@ Public Class Fmain
                 Do
                     PicE.Location = New Point(Rnd() * (ClientSize.Width - Pe.Width), Rnd() * (ClientSize.Height - 40 - Pe.Height - Lbws.Top - Lbws.Height) + Lbws.Top + Lbws.Height)
                     LbE.Location = New Point(PicE.Left + (PicE.Width - LbE.Width) / 2, PicE.Top + PicE.Height)
-                Loop Until (Math.Abs(Pe.Left - PicE.Left) > Pe.Width And Math.Abs(Pe.Top - PicE.Top) > Pe.Height)
+                Loop Until (Math.Abs(Pe.Left - PicE.Left) > Pe.Width Or Math.Abs(Pe.Top - PicE.Top) > Pe.Height)
                 Pe.Visible = True
                 PicE.Visible = True
                 LbE.Visible = True
@@ -294,6 +294,10 @@ Public Class Fmain
         AxWmp.URL = Application.StartupPath & "\sound\lose.wav"
         BtLever.Text = "重新开始"
         BtLever.Visible = True
+        TimerA.Enabled = False
+        TimerUp.Enabled = False
+        TimerDb.Enabled = False
+        TimerSum.Enabled = False
     End Sub
 
     Private Sub TimerUp_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TimerUp.Tick
@@ -312,8 +316,9 @@ Public Class Fmain
 
     Private Sub PicB_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PicB.Click
         ' A left click does not score at once. It starts TimerA (300 ms), and PicB_DoubleClick
-        ' stops that and counts a miss if a second click follows in time.
-        If PicB.Tag = Windows.Forms.MouseButtons.Left.ToString Then TimerA.Enabled = True Else TimerUp_Tick(sender, e)
+        ' stops that and counts a miss if a second click follows in time. A right click's miss was
+        ' already counted in PicB_MouseDown.
+        If PicB.Tag = Windows.Forms.MouseButtons.Left.ToString Then TimerA.Enabled = True Else If PicB.Tag <> Windows.Forms.MouseButtons.Right.ToString Then TimerUp_Tick(sender, e)
     End Sub
 
     Private Sub TimerDb_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TimerDb.Tick

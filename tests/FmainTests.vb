@@ -70,7 +70,7 @@ Public Class FmainTests
         Next
         ChooseLevel(5)
         Assert.True(f.PicE.Visible And f.LbE.Visible)
-        Assert.True(Math.Abs(f.Pe.Left - f.PicE.Left) > f.Pe.Width And Math.Abs(f.Pe.Top - f.PicE.Top) > f.Pe.Height)
+        Assert.True(Math.Abs(f.Pe.Left - f.PicE.Left) > f.Pe.Width Or Math.Abs(f.Pe.Top - f.PicE.Top) > f.Pe.Height)
     End Sub
 
     <Fact>
@@ -145,6 +145,25 @@ Public Class FmainTests
     End Sub
 
     <Fact>
+    Public Sub DragTargetIsPlacedOnAShortWindow()
+        Open()
+        f.WindowState = FormWindowState.Normal
+        f.ClientSize = New Size(800, 530) ' maximized on an 800 x 600 screen
+        Dim testThread = Threading.Thread.CurrentThread
+        Using New Threading.Timer(Sub() testThread.Abort(), Nothing, 10000, Threading.Timeout.Infinite)
+            Try
+                For i = 1 To 300
+                    ChooseLevel(5)
+                    Raise(f.TimerA, "Tick")
+                Next
+            Catch ex As Threading.ThreadAbortException
+                Threading.Thread.ResetAbort()
+                Assert.True(False, "placing the picture away from the box never ends")
+            End Try
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub DroppingThePictureInTheBoxScoresAndAClickIsAMiss()
         Open()
         ChooseLevel(5)
@@ -211,7 +230,10 @@ Public Class FmainTests
         Open()
         ChooseLevel(2)
         Raise(f.PicB, "DoubleClick")
+        Raise(f.PicB, "MouseDown", Press(MouseButtons.Left))
+        Raise(f.PicB, "Click")
         Raise(f.TimerSum, "Tick")
+        Assert.False(f.TimerA.Enabled Or f.TimerSum.Enabled)
         Assert.Empty(Shown)
         Assert.True(f.Lbgameover.Visible)
         Assert.Equal("失 败", f.Lbgameover.Text)
