@@ -33,7 +33,7 @@ Public Class Fmain
 
     Private Sub PicB_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles PicB.MouseDown
         If e.Button = Windows.Forms.MouseButtons.Right Then TimerUp_Tick(sender, e)
-        PicB.Tag = CType(e.Button, MouseButtons).ToString
+        PicB.Tag = e.Button.ToString
     End Sub
 
     Private Sub PicC_DoubleClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PicC.DoubleClick
@@ -276,7 +276,7 @@ Public Class Fmain
             If BmyLever < 6 Then TimerUp.Interval = BLtLever(BmyLever - 1) * (800 + (IIf(Bwh = 4, 6, Bwh) - 1) * 200)
             ' The hover target needs TimerA's dwell to finish, so the limit is kept at least 1.4
             ' times that dwell, e.g. 420 ms for 300 ms.
-            If Bwh = 1 And TimerA.Interval * 1.4 > TimerUp.Interval Then TimerUp.Interval = TimerA.Interval() * 1.4
+            If Bwh = 1 And TimerA.Interval * 1.4 > TimerUp.Interval Then TimerUp.Interval = TimerA.Interval * 1.4
             TimerUp.Enabled = True
         End If
         TimerA.Enabled = False
